@@ -1,0 +1,147 @@
+Public Class AnalyserTests
+
+    Private Function TechRow(ByVal objTable As DataTable, ByVal strTechName As String) As DataRow
+        Return objTable.Select("TechName = '" & strTechName & "'")(0)
+    End Function
+
+    <Fact>
+    Public Sub MainWindowOpensWithItsMarkersAndIcon()
+        Using objForm As Analyser = OpenAnalyser(Nothing)
+            Assert.True(objForm.picTechTreeRed.Visible)
+            Assert.False(objForm.picTechTreeGreen.Visible)
+            Assert.NotNull(objForm.picTechTreeRed.Image)
+            Assert.NotNull(objForm.picStringsGreen.Image)
+            Assert.NotNull(objForm.Icon)
+            Assert.Equal(Color.Red, objForm.btnFindSotSFolder.BackColor)
+            Assert.False(objForm.btnLoadSotSFiles.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GameFolderIsWrittenOnCloseAndReadAtTheNextStart()
+        Dim strGame As String = NewGameFolder()
+        Dim objForm As Analyser = OpenAnalyser(strGame)
+        Assert.True(objForm.btnLoadSotSFiles.Enabled)
+        Assert.True(objForm.btnRemoveAllSotSAMods.Enabled)
+
+        System.IO.File.Delete("Analyser.ini")
+        objForm.Close()
+        Assert.Equal(strGame, New AnalyserINI().SotSFolder)
+
+        ' A folder that has gone since does not count as chosen.
+        System.IO.Directory.Delete(strGame, True)
+        Using objNextStart As Analyser = OpenAnalyser(strGame)
+            Assert.False(objNextStart.btnLoadSotSFiles.Enabled)
+            Assert.Equal(Color.Red, objNextStart.btnFindSotSFolder.BackColor)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LoadSotSFilesReadsTheTechTreeStringsAndWeaponsFromTheArchives()
+        Using objForm As Analyser = OpenAnalyser(NewGameFolder())
+            objForm.btnLoadSotSFiles.PerformClick()
+
+            Dim objTechs As DataTable = objForm.grdTechTreeData.DataSource
+            Assert.Equal(5, objTechs.Rows.Count)
+            Assert.Equal("Cruiser Construction", TechRow(objTechs, "IND_CruisCon")("GameName"))
+            Assert.Equal("Shipyards can lay down cruiser hulls.", TechRow(objTechs, "IND_CruisCon")("GameDescription"))
+            Assert.Equal("DRV_Fusn", TechRow(objTechs, "DRV_Fusn")("GameName"))
+            Assert.Equal("Weapons\RedLaser.weapon", TechRow(objTechs, "IND_CruisCon")("Weapon"))
+            Assert.Equal(4, objTechs.DataSet.Tables("AllowsData").Rows.Count)
+            Assert.Equal(2, objTechs.DataSet.Tables("ShipData").Select("TechID = " & TechRow(objTechs, "IND_CruisCon")("TechID")).Length)
+
+            Dim objWeapons As DataTable = objForm.grdWeaponData.DataSource
+            Assert.Equal(2, objWeapons.Rows.Count)
+            Dim objLaser As DataRow = objWeapons.Select("WeaponName = 'Red Laser'")(0)
+            Assert.Equal("Weapons/RedLaser.weapon", objLaser("££££FileName"))
+            Assert.Equal(1.5, objLaser("Recharge_Time"))
+            Assert.Equal(True, objLaser("FC_Requires_LOS"))
+            Assert.Equal(40, objLaser("Rating_Dam"))
+            Assert.Same(objForm.TechTreeAnalysis, objForm.tabData.SelectedTab)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LoadTechTreeReadsThePickedFileWithOrWithoutStrings()
+        Using objForm As Analyser = OpenAnalyser(NewGameFolder())
+            ' What btnFindTechTreeFile_Click keeps from its file dialog.
+            SetField(objForm, "m_strTechTreeFileLocation", System.IO.Path.Combine(StubFolder, "TechTree", "MasterTechList.tech"))
+            SetField(objForm, "m_blnTechTreeFileLocationLoaded", True)
+            objForm.btnLoadTechTreeData.Enabled = True
+
+            objForm.btnLoadTechTreeData.PerformClick()
+            Dim objTechs As DataTable = objForm.grdTechTreeData.DataSource
+            Assert.Equal(5, objTechs.Rows.Count)
+            Assert.Equal("IND_CruisCon", TechRow(objTechs, "IND_CruisCon")("GameName"))
+            Assert.True(objForm.btnOutput.Enabled)
+            Assert.True(objForm.btnTechTreeOptions.Enabled)
+
+            ' And with the Strings.csv that btnFindStringsFile_Click keeps.
+            SetField(objForm, "m_strStringsFileLocation", System.IO.Path.Combine(StubFolder, "Strings.csv"))
+            SetField(objForm, "m_blnStringsFileLocationLoaded", True)
+            objForm.btnLoadTechTreeData.PerformClick()
+            objTechs = objForm.grdTechTreeData.DataSource
+            Assert.Equal(5, objTechs.Rows.Count)
+            Assert.Equal("Cloning", TechRow(objTechs, "BIO_Cloning")("GameName"))
+            Assert.Equal("Remote hands for the first factories.", TechRow(objTechs, "IND_Waldo")("GameDescription"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LoadWeaponDataReadsEveryWeaponFileOfTheFolder()
+        Using objForm As Analyser = OpenAnalyser(NewGameFolder())
+            ' What btnFindWeaponFolder_Click keeps from its folder dialog.
+            SetField(objForm, "m_strWeaponFolderLocation", System.IO.Path.Combine(StubFolder, "Weapons"))
+            SetField(objForm, "m_blnWeaponFolderLocationLoaded", True)
+            objForm.btnLoadWeaponData.Enabled = True
+
+            objForm.btnLoadWeaponData.PerformClick()
+            Dim objWeapons As DataTable = objForm.grdWeaponData.DataSource
+            Assert.Equal(2, objWeapons.Rows.Count)
+            Dim objNuke As DataRow = objWeapons.Select("WeaponName = 'Nuke'")(0)
+            Assert.Equal(System.IO.Path.Combine(StubFolder, "Weapons", "Nuke.weapon"), objNuke("££££FileName"))
+            Assert.Equal(120, objNuke("Cost"))
+            Assert.Equal(8.25, objNuke("Recharge_Time"))
+            Assert.Equal(True, objNuke("Tracking"))
+            ' Each row holds only its own file's values.
+            Assert.Equal(False, objWeapons.Select("WeaponName = 'Red Laser'")(0)("Tracking"))
+            Assert.Same(objForm.WeaponAnalysis, objForm.tabData.SelectedTab)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RemoveAllSotSAModsDeletesTheModFoldersAndRestoresTheMounts()
+        Dim strGame As String = NewGameFolder()
+        Dim strINI As String = System.IO.Path.Combine(strGame, "sots.ini")
+        Dim strOriginal() As String = System.IO.File.ReadAllLines(strINI)
+        System.IO.Directory.CreateDirectory(System.IO.Path.Combine(strGame, "SotSA-Old", "TechTree"))
+        System.IO.Directory.CreateDirectory(System.IO.Path.Combine(strGame, "Other"))
+        System.IO.File.WriteAllLines(strINI, {strOriginal(0), strOriginal(1), strOriginal(2), strOriginal(3), _
+                                              "Mount1=SotSA-Old/", "Mount2=sots_local.gob/", "Mount3=sots.gob/"})
+
+        Using objForm As Analyser = OpenAnalyser(strGame)
+            objForm.btnRemoveAllSotSAMods.PerformClick()
+        End Using
+
+        Assert.False(System.IO.Directory.Exists(System.IO.Path.Combine(strGame, "SotSA-Old")))
+        Assert.True(System.IO.Directory.Exists(System.IO.Path.Combine(strGame, "Other")))
+        Assert.Equal(strOriginal, System.IO.File.ReadAllLines(strINI))
+    End Sub
+
+    <Fact>
+    Public Sub ClearAllDataEmptiesTheGridsAndDisablesTheButtons()
+        Using objForm As Analyser = OpenAnalyser(NewGameFolder())
+            objForm.btnLoadSotSFiles.PerformClick()
+            objForm.btnClearData.PerformClick()
+
+            Assert.Null(objForm.grdTechTreeData.DataSource)
+            Assert.Null(objForm.grdWeaponData.DataSource)
+            Assert.False(objForm.btnOutput.Enabled)
+            Assert.False(objForm.btnTechTreeOptions.Enabled)
+            Assert.False(objForm.btnLoadTechTreeData.Enabled)
+            Assert.True(objForm.picTechTreeRed.Visible)
+            Assert.False(CBool(GetField(objForm, "m_blnTechTreeFileLocationLoaded")))
+        End Using
+    End Sub
+
+End Class
