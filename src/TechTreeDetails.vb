@@ -297,8 +297,11 @@ Public Class TechTreeDetails
         Dim blnAtLeastOneTech As Boolean = False
         Dim objParentDR As DataRow = Nothing
 
+        ' Allows rows name a tech by its TechName; the dialog's name may be the game name.
+        Dim strTechName As String = Me.m_objDS.Tables("TechTreeData").Select("TechID = " & Me.m_intTechID.ToString)(0)("TechName")
+
         ' Single quotes are doubled for the filter literal, so a name like Bob's becomes 'Bob''s'.
-        For Each objAllowsDR As DataRow In Me.m_objDS.Tables("AllowsData").Select("AllowsName = '" & Replace(m_strTechName, "'", "''") & "'")
+        For Each objAllowsDR As DataRow In Me.m_objDS.Tables("AllowsData").Select("AllowsName = '" & Replace(strTechName, "'", "''") & "'")
 
             blnAtLeastOneTech = True
             ' Each AllowsData TechID needs a matching TechTreeData row, because (0) takes the
