@@ -797,6 +797,20 @@ Public Class TechTreeOptions
     End Sub
 
     Private Sub option_ExtremeRandomise()
+        Dim intPercentageSkew As Integer = Me.trkPercentageSkew.Value * 10
+
+        With m_objDS.Tables("AllowsData")
+            Dim drwCurrent As DataRow
+
+            ' Unlike option_RandomiseAllPercentages, chances of 0 (racial exclusions) are randomised too.
+            For Each drwCurrent In .Rows()
+                drwCurrent.Item("Human") = RandomPercentage(intPercentageSkew)
+                drwCurrent.Item("Zuul") = RandomPercentage(intPercentageSkew)
+                drwCurrent.Item("Hiver") = RandomPercentage(intPercentageSkew)
+                drwCurrent.Item("Tarkas") = RandomPercentage(intPercentageSkew)
+                drwCurrent.Item("Liir") = RandomPercentage(intPercentageSkew)
+            Next
+        End With
 
     End Sub
 

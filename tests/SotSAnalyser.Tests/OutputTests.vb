@@ -34,6 +34,32 @@ Public Class OutputTests
     End Sub
 
     <Fact>
+    Public Sub TechTreeOutputWritesToTheDefaultOrTheChosenFolder()
+        Dim objDS As DataSet = ReadTechFile(System.IO.Path.Combine(StubFolder, "TechTree", "MasterTechList.tech"))
+        Dim objINI As New AnalyserINI
+        objINI.EXELocation = NewFolder()
+
+        Using objOutput As New Output(objDS, Nothing, Nothing, Nothing, objINI)
+            objOutput.Show()
+            objOutput.txtModFolderName.Text = "Ignored"
+            objOutput.btnTechTreeOutput.PerformClick()
+            ' The default under the EXE location keeps the dated name it was given when opened.
+            Dim strDated As String = System.IO.Directory.GetDirectories(objINI.EXELocation).Single()
+            Assert.Matches("^\d{8}-\d{6}$", System.IO.Path.GetFileName(strDated))
+            Assert.True(System.IO.File.Exists(System.IO.Path.Combine(strDated, "MasterTechList.tech")))
+        End Using
+
+        Dim strChosen As String = System.IO.Path.Combine(NewFolder(), "Chosen")
+        Using objOutput As New Output(objDS, Nothing, Nothing, Nothing, objINI)
+            objOutput.Show()
+            objOutput.chkSpecifyTechTreeOutput.Checked = True
+            objOutput.txtTechTreeOutputPath.Text = strChosen
+            objOutput.btnTechTreeOutput.PerformClick()
+        End Using
+        Assert.True(System.IO.File.Exists(System.IO.Path.Combine(strChosen, "MasterTechList.tech")))
+    End Sub
+
+    <Fact>
     Public Sub ModOutputWritesTheModFolderAndMountsItAsTheRadioButtonsSay()
         Dim strGame As String = NewGameFolder()
         Dim strINI As String = System.IO.Path.Combine(strGame, "sots.ini")
