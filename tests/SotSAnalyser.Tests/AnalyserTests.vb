@@ -65,7 +65,7 @@ Public Class AnalyserTests
     Public Sub LoadTechTreeReadsThePickedFileWithOrWithoutStrings()
         Using objForm As Analyser = OpenAnalyser(NewGameFolder())
             ' What btnFindTechTreeFile_Click keeps from its file dialog.
-            SetField(objForm, "m_strTechTreeFileLocation", System.IO.Path.Combine(StubFolder, "TechTree", "MasterTechList.tech"))
+            SetField(objForm, "m_strTechTreeFileLocation", StubTechFile)
             SetField(objForm, "m_blnTechTreeFileLocationLoaded", True)
             objForm.btnLoadTechTreeData.Enabled = True
 

@@ -2,7 +2,7 @@ Public Class FormTests
 
     <Fact>
     Public Sub TechDetailsAddsRowsUnderItsOwnTechID()
-        Dim objDS As DataSet = ReadTechFile(System.IO.Path.Combine(StubFolder, "TechTree", "MasterTechList.tech"))
+        Dim objDS As DataSet = ReadTechFile(StubTechFile)
         Dim intTechID As Integer = objDS.Tables("TechTreeData").Select("TechName = 'DRV_Fusn'")(0)("TechID")
 
         Using objDetails As New TechTreeDetails(objDS, intTechID, "DRV_Fusn", "")

@@ -14,7 +14,7 @@ Public Class OutputTests
 
     <Fact>
     Public Sub WrittenTechTreeReadsBackToTheSameRows()
-        Dim objDS As DataSet = ReadTechFile(System.IO.Path.Combine(StubFolder, "TechTree", "MasterTechList.tech"))
+        Dim objDS As DataSet = ReadTechFile(StubTechFile)
         ' Values as Tech Tree Options and the details dialog leave them.
         objDS.Tables("AllowsData").Rows(1)("Human") = 77
         objDS.Tables("AllowsData").Rows(2)("ResearchCost") = 1237.5
@@ -35,7 +35,7 @@ Public Class OutputTests
 
     <Fact>
     Public Sub TechTreeOutputWritesToTheDefaultOrTheChosenFolder()
-        Dim objDS As DataSet = ReadTechFile(System.IO.Path.Combine(StubFolder, "TechTree", "MasterTechList.tech"))
+        Dim objDS As DataSet = ReadTechFile(StubTechFile)
         Dim objINI As New AnalyserINI
         objINI.EXELocation = NewFolder()
 

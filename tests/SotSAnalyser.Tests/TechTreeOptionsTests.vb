@@ -6,7 +6,7 @@
 ''' </summary>
 Public Class TechTreeOptionsTests
 
-    Private ReadOnly m_objDS As DataSet = ReadTechFile(System.IO.Path.Combine(StubFolder, "TechTree", "MasterTechList.tech"))
+    Private ReadOnly m_objDS As DataSet = ReadTechFile(StubTechFile)
     Private ReadOnly m_strRaces() As String = {"Human", "Zuul", "Hiver", "Tarkas", "Liir"}
 
     Private Function Apply(ByVal strOption As String, ByVal objSetControls As Action(Of TechTreeOptions)) As DataTable

@@ -8,6 +8,7 @@
 Module TestSupport
 
     Public ReadOnly StubFolder As String = System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "stubs")
+    Public ReadOnly StubTechFile As String = System.IO.Path.Combine(StubFolder, "TechTree", "MasterTechList.tech")
 
     Public Function NewFolder() As String
         Dim strFolder As String = System.IO.Path.Combine(System.IO.Path.GetTempPath(), "AnalyserTestRuns", Guid.NewGuid().ToString("N"))
