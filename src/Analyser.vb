@@ -243,7 +243,6 @@ Public Class Analyser
     Private Sub btnLoadSotSFiles_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnLoadSotSFiles.Click
         Dim strStringsLocalFile, strSotSFile As String
         Dim strCurrentLine As String
-        Dim abOutputByte(1000000) As Byte
         Dim strFile, strLine As String
         Dim intBytesRead As Integer
         Dim objASCIIEncoding As New ASCIIEncoding
@@ -287,10 +286,10 @@ Public Class Analyser
                 If objZipEntry.Name.IndexOf("Strings.csv") > -1 And objZipEntry.IsFile Then
 
                     'if we're here then we've found the file, so extract it and chuck it into a collection
-                    intBytesRead = objInputStream.Read(abOutputByte, 0, 1000000)
+                    strFile = New StreamReader(objInputStream, objASCIIEncoding, False).ReadToEnd
+                    intBytesRead = strFile.Length
 
                     If intBytesRead > 0 Then
-                        strFile = objASCIIEncoding.GetString(abOutputByte, 0, intBytesRead)
                         For Each strLine In strFile.Split(vbCrLf)
                             m_colStringsFile.Add(strLine.Trim)
                         Next
@@ -319,19 +318,16 @@ Public Class Analyser
                 If objZipEntry.Name.IndexOf("MasterTechList.tech") > -1 Then
                     If objZipEntry.IsFile Then
 
-                        ' Each entry gets one Read call into the shared buffer, which holds at
-                        ' most 1,000,000 bytes. Only the first intBytesRead bytes are decoded, so
-                        ' bytes left over from an earlier, longer entry never leak into this one.
-                        intBytesRead = objInputStream.Read(abOutputByte, 0, 1000000)
+                        ' The whole entry is read, however long, up to the end of this entry.
+                        strFile = New StreamReader(objInputStream, objASCIIEncoding, False).ReadToEnd
+                        intBytesRead = strFile.Length
 
                         If intBytesRead > 0 Then
-                            strFile = objASCIIEncoding.GetString(abOutputByte, 0, intBytesRead)
                             For Each strLine In strFile.Split(vbCrLf)
-                                ' there seem to be some weird control characters at the start of each line in the tech file
-                                ' they look like "\" characters, so just ignore them
+                                ' splitting on the CR of each CRLF leaves the LF at the start of every
+                                ' later line, so strip it
                                 If strLine.Length > 0 Then
-                                    ' The first character of every non-empty line is dropped.
-                                    m_colTechTreeFile.Add(strLine.Substring(1))
+                                    m_colTechTreeFile.Add(strLine.TrimStart(vbLf))
                                 Else
                                     m_colTechTreeFile.Add(strLine)
                                 End If
@@ -348,6 +344,8 @@ Public Class Analyser
                                 m_blnTechTreeFileLocationLoaded = True
                                 LoadTechTreeData(False)
                                 m_blnTechTreeFileLocationLoaded = False
+                            Else
+                                LoadTechTreeData(False)
                             End If
                         End If
                     End If
@@ -355,15 +353,15 @@ Public Class Analyser
                 ElseIf objZipEntry.Name.IndexOf(".weapon") > -1 Then
                     If objZipEntry.IsFile Then
 
-                        intBytesRead = objInputStream.Read(abOutputByte, 0, 1000000)
+                        strFile = New StreamReader(objInputStream, objASCIIEncoding, False).ReadToEnd
+                        intBytesRead = strFile.Length
 
                         If intBytesRead > 0 Then
-                            strFile = objASCIIEncoding.GetString(abOutputByte, 0, intBytesRead)
                             For Each strLine In strFile.Split(vbCrLf)
-                                ' there seem to be some weird control characters at the start of each line in the tech file
-                                ' they look like "\" characters, so just ignore them
+                                ' splitting on the CR of each CRLF leaves the LF at the start of every
+                                ' later line, so strip it
                                 If strLine.Length > 0 Then
-                                    m_colWeaponFile.Add(strLine.Substring(1))
+                                    m_colWeaponFile.Add(strLine.TrimStart(vbLf))
                                 Else
                                     m_colWeaponFile.Add(strLine)
                                 End If
@@ -376,6 +374,8 @@ Public Class Analyser
                                 m_blnWeaponFolderLocationLoaded = True
                                 LoadWeaponData(False, objZipEntry.Name)
                                 m_blnWeaponFolderLocationLoaded = False
+                            Else
+                                LoadWeaponData(False, objZipEntry.Name)
                             End If
 
                         End If

@@ -129,20 +129,20 @@ Class TechTreeAnalyser
             Select Case strLine(0).ToLower
 
                 Case "name"
-                    objDR("TechName") = colTech(intCount).Replace("name", "").Replace("""", "").Trim()
+                    objDR("TechName") = colTech(intCount).Trim.Substring(strLine(0).Length).Replace("""", "").Trim()
                     strTechName = objDR("TechName")
                 Case "family"
-                    objDR("Family") = colTech(intCount).Replace("family", "").Replace("""", "").Trim()
+                    objDR("Family") = colTech(intCount).Trim.Substring(strLine(0).Length).Replace("""", "").Trim()
                 Case "threat"
-                    objDR("Threat") = colTech(intCount).Replace("threat", "").Replace("""", "").Trim()
+                    objDR("Threat") = colTech(intCount).Trim.Substring(strLine(0).Length).Replace("""", "").Trim()
                 Case "type"
-                    objDR("Type") = colTech(intCount).Replace("type", "").Replace("""", "").Trim()
+                    objDR("Type") = colTech(intCount).Trim.Substring(strLine(0).Length).Replace("""", "").Trim()
                 Case "option_cost"
-                    objDR("OptionCost") = colTech(intCount).Replace("OPTION_COST", "").Replace("""", "").Trim()
+                    objDR("OptionCost") = colTech(intCount).Trim.Substring(strLine(0).Length).Replace("""", "").Trim()
                 Case "group"
-                    objDR("Group") = colTech(intCount).Replace("GROUP", "").Replace("group", "").Replace("Group", "").Replace("""", "").Trim()
+                    objDR("Group") = colTech(intCount).Trim.Substring(strLine(0).Length).Replace("""", "").Trim()
                 Case "unlock_explicitly"
-                    objDR("UnlockExplicitly") = colTech(intCount).Replace("unlock_explicitly", "").Replace("""", "").Trim()
+                    objDR("UnlockExplicitly") = colTech(intCount).Trim.Substring(strLine(0).Length).Replace("""", "").Trim()
                 Case "weapon"
                     ' The file name comes from the line after the "weapon" keyword.
                     objDR("Weapon") = colTech(intCount + 1).Replace("filename", "").Replace("""", "").Trim
@@ -239,7 +239,7 @@ Class TechTreeAnalyser
         ' Quotes, colons and the keyword are removed before splitting. For example, "allows Foo
         ' 1200RP" gives name "Foo" and cost "1200". With more than two tokens, seven are required,
         ' in the order Human, Zuul, Hiver, Tarkas, Liir.
-        Dim strLine() As String = PrepareString(strAllowsLine.Replace("allows", "").Replace("""", "").Replace(":", ""))
+        Dim strLine() As String = PrepareString(Replace(strAllowsLine, "allows", "", Compare:=CompareMethod.Text).Replace("""", "").Replace(":", ""))
 
         objDR("TechID") = Me.m_intTechCount
         objDR("AllowsName") = strLine(0)
@@ -267,13 +267,12 @@ Class TechTreeAnalyser
             If strLine.IndexOf("inc") > -1 Or strLine.IndexOf("dec") > -1 Then
 
                 objDR("TechID") = Me.m_intTechCount
-                ' Every "inc" and "dec" in the line is removed from the name, not just the
-                ' keyword.
-                objDR("StrategyName") = strLine.Replace("inc", "").Replace("dec", "").Trim
+                ' Only the leading "inc" or "dec" keyword is removed from the name.
+                objDR("StrategyName") = strLine.Trim.Substring(3).Trim
 
-                If strLine.IndexOf("inc") > 0 Then
+                If strLine.Trim.StartsWith("inc") Then
                     objDR("Modification") = "inc"
-                ElseIf strLine.IndexOf("dec") > 0 Then
+                ElseIf strLine.Trim.StartsWith("dec") Then
                     objDR("Modification") = "dec"
                 End If
                 Me.m_colStrategyDR.Add(objDR)

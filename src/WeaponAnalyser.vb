@@ -52,14 +52,14 @@ Class WeaponAnalyser
 
     Private Sub GetWeaponData(ByVal strItemName As String, ByVal strItemValue As String)
 
-        If strItemName = "name" Then strItemName = "weaponname"
+        If strItemName.ToLower = "name" Then strItemName = "weaponname"
 
+        strItemName = strItemName.Replace("/", "")
         If RequiredString(strItemName) Then
             ' Rating values must be integers and are scaled by ten, so "7" becomes "70".
-            If strItemName.IndexOf("Rating_".ToLower()) > -1 Then
+            If strItemName.ToLower().IndexOf("Rating_".ToLower()) > -1 Then
                 strItemValue = (CType(strItemValue, Integer) * 10).ToString
             End If
-            strItemName = strItemName.Replace("/", "")
             strItemValue = strItemValue.Replace("""", "").Replace("@", "").Replace(";", "").Replace("'", "")
             m_objDR(strItemName) = strItemValue.Trim
         End If

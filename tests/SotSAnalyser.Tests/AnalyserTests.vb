@@ -58,6 +58,50 @@ Public Class AnalyserTests
             Assert.Equal(True, objLaser("FC_Requires_LOS"))
             Assert.Equal(40, objLaser("Rating_Dam"))
             Assert.Same(objForm.TechTreeAnalysis, objForm.tabData.SelectedTab)
+
+            ' Again after a tech file and a weapon folder were picked.
+            SetField(objForm, "m_blnTechTreeFileLocationLoaded", True)
+            SetField(objForm, "m_blnWeaponFolderLocationLoaded", True)
+            objForm.btnLoadSotSFiles.PerformClick()
+            Assert.Equal(5, objTechs.Rows.Count)
+            Assert.Equal(2, objWeapons.Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LoadSotSFilesReadsEachArchiveEntryWholeFromItsFirstLine()
+        Dim strGame As String = NewGameFolder()
+        ' A tech list past 1,000,000 bytes that starts at its first block, and a weapon that starts
+        ' at its name.
+        Dim strTech As String = System.IO.File.ReadAllText(StubTechFile)
+        strTech = strTech.Substring(strTech.IndexOf("tech" & vbCrLf)) & _
+                  String.Concat(Enumerable.Repeat("// filler to take the list past a megabyte" & vbCrLf, 25000)) & _
+                  "tech" & vbCrLf & "{" & vbCrLf & vbTab & "name" & vbTab & """IND_Last""" & vbCrLf & _
+                  vbTab & "Allows" & vbTab & """IND_Waldo""" & vbTab & "900RP" & vbCrLf & "}" & vbCrLf
+        Dim strWeapon As String = "name" & vbTab & "Plain Gun" & vbCrLf & "Rating_Dam" & vbTab & "4" & vbCrLf & "TT/L" & vbTab & "2.5" & vbCrLf
+        Using objZip As New ICSharpCode.SharpZipLib.Zip.ZipOutputStream(System.IO.File.Create(System.IO.Path.Combine(strGame, "sots.gob")))
+            For Each objEntry As KeyValuePair(Of String, String) In {New KeyValuePair(Of String, String)("TechTree/MasterTechList.tech", strTech), _
+                                                                     New KeyValuePair(Of String, String)("Weapons/Plain.weapon", strWeapon)}
+                objZip.PutNextEntry(New ICSharpCode.SharpZipLib.Zip.ZipEntry(objEntry.Key))
+                Dim abEntry() As Byte = System.Text.Encoding.ASCII.GetBytes(objEntry.Value)
+                objZip.Write(abEntry, 0, abEntry.Length)
+            Next
+        End Using
+
+        Using objForm As Analyser = OpenAnalyser(strGame)
+            objForm.btnLoadSotSFiles.PerformClick()
+
+            Dim objTechs As DataTable = objForm.grdTechTreeData.DataSource
+            Assert.Equal(6, objTechs.Rows.Count)
+            Assert.Equal("Waldos", TechRow(objTechs, "IND_Waldo")("GameName"))
+            Dim objAllows() As DataRow = objTechs.DataSet.Tables("AllowsData").Select("TechID = " & TechRow(objTechs, "IND_Last")("TechID"))
+            Assert.Equal("IND_Waldo", objAllows.Single()("AllowsName"))
+            Assert.Equal("900", objAllows.Single()("ResearchCost"))
+
+            Dim objWeapon As DataRow = CType(objForm.grdWeaponData.DataSource, DataTable).Rows(0)
+            Assert.Equal("Plain Gun", objWeapon("WeaponName"))
+            Assert.Equal(40, objWeapon("Rating_Dam"))
+            Assert.Equal(2.5, objWeapon("TTL"))
         End Using
     End Sub
 
