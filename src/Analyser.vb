@@ -490,9 +490,9 @@ Public Class Analyser
         Dim objOutput As Output
 
         For Each strDir In Directory.GetDirectories(m_objAnalyserINI.SotSFolder)
-            ' Matched case-sensitively against the full path returned by GetDirectories. Each
-            ' matching folder is deleted recursively with all its contents.
-            If strDir.IndexOf("SotSA") > -1 Then
+            ' Matched case-sensitively against the folder's own name, not the game folder's path.
+            ' Each matching folder is deleted recursively with all its contents.
+            If Path.GetFileName(strDir).IndexOf("SotSA") > -1 Then
                 Directory.Delete(strDir, True)
             End If
         Next

@@ -155,7 +155,9 @@ Public Class AnalyserTests
 
     <Fact>
     Public Sub RemoveAllSotSAModsDeletesTheModFoldersAndRestoresTheMounts()
-        Dim strGame As String = NewGameFolder()
+        ' A game folder whose own path holds the marker: only the mod folders inside it go.
+        Dim strGame As String = System.IO.Path.Combine(NewFolder(), "SotSA Games")
+        System.IO.Directory.Move(NewGameFolder(), strGame)
         Dim strINI As String = System.IO.Path.Combine(strGame, "sots.ini")
         Dim strOriginal() As String = System.IO.File.ReadAllLines(strINI)
         System.IO.Directory.CreateDirectory(System.IO.Path.Combine(strGame, "SotSA-Old", "TechTree"))
