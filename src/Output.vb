@@ -172,8 +172,9 @@ Public Class Output
             Next strEachLine
 
             If radAddSotSINIToFolder.Checked Then
-                ' WriteAllLines does not create folders, so the SotSA mod folder must already
-                ' exist or this throws.
+                ' WriteAllLines does not create folders, so the SotSA mod folder is created first
+                ' for when no tech tree output has made it.
+                System.IO.Directory.CreateDirectory(m_objAnalyserINI.SotSFolder & "\SotSA-" & m_strModFolderName)
                 System.IO.File.WriteAllLines(m_objAnalyserINI.SotSFolder & "\SotSA-" & m_strModFolderName & "\sots.ini", lstSotSINI.ToArray())
             ElseIf radOverwriteINIConfig.Checked Then
                 System.IO.File.WriteAllLines(m_objAnalyserINI.SotSFolder & "\sots.ini", lstSotSINI.ToArray())

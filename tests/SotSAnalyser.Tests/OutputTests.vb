@@ -93,6 +93,14 @@ Public Class OutputTests
             Assert.True(System.IO.File.Exists(System.IO.Path.Combine(strGame, "SotSA-Second", "TechTree", "MasterTechList.tech")))
             Assert.False(System.IO.File.Exists(System.IO.Path.Combine(strGame, "SotSA-Second", "sots.ini")))
             Assert.Equal("Mount1=SotSA-Second/", System.IO.File.ReadAllLines(strINI)(4))
+
+            ' With no tech tree to write, the mod folder is still made for its sots.ini.
+            Using objOutput As New Output(Nothing, Nothing, Nothing, Nothing, objINI)
+                objOutput.Show()
+                objOutput.txtModFolderName.Text = "Third"
+                objOutput.btnGeneralOutput.PerformClick()
+            End Using
+            Assert.True(System.IO.File.Exists(System.IO.Path.Combine(strGame, "SotSA-Third", "sots.ini")))
         End Using
     End Sub
 
