@@ -289,7 +289,7 @@ Public Class TechTreeOptions
                 intMaxNumber += intSkew
         End Select
 
-        Return m_objRandomiser.Next(intMinNumber, intMaxNumber)
+        Return m_objRandomiser.Next(intMinNumber, intMaxNumber + 1)
     End Function
 
     Public Function RandomResearch(ByVal intSkew As Integer, ByVal intMinNumber As Integer, ByVal intMaxNumber As Integer) As Integer
@@ -384,7 +384,7 @@ Public Class TechTreeOptions
 
         With m_objDS.Tables("AllowsData")
             For Each drwCurrent In .Rows
-                If Not IsDBNull(drwCurrent.Item("Human")) Then
+                If Not IsDBNull(drwCurrent.Item("Human")) AndAlso drwCurrent.Item("Human") > 0 Then
                     If (drwCurrent.Item("Human") + numAlterAllPercentages.Value) < 100 AndAlso _
                     (drwCurrent.Item("Human") + numAlterAllPercentages.Value) > 0 Then
                         drwCurrent.Item("Human") += numAlterAllPercentages.Value
@@ -394,7 +394,7 @@ Public Class TechTreeOptions
                         drwCurrent.Item("Human") = 0
                     End If
                 End If
-                If Not IsDBNull(drwCurrent.Item("Zuul")) Then
+                If Not IsDBNull(drwCurrent.Item("Zuul")) AndAlso drwCurrent.Item("Zuul") > 0 Then
                     If (drwCurrent.Item("Zuul") + numAlterAllPercentages.Value) < 100 AndAlso _
                     (drwCurrent.Item("Zuul") + numAlterAllPercentages.Value) > 0 Then
                         drwCurrent.Item("Zuul") += numAlterAllPercentages.Value
@@ -404,7 +404,7 @@ Public Class TechTreeOptions
                         drwCurrent.Item("Zuul") = 0
                     End If
                 End If
-                If Not IsDBNull(drwCurrent.Item("Hiver")) Then
+                If Not IsDBNull(drwCurrent.Item("Hiver")) AndAlso drwCurrent.Item("Hiver") > 0 Then
                     If (drwCurrent.Item("Hiver") + numAlterAllPercentages.Value) < 100 AndAlso _
                     (drwCurrent.Item("Hiver") + numAlterAllPercentages.Value) > 0 Then
                         drwCurrent.Item("Hiver") += numAlterAllPercentages.Value
@@ -414,7 +414,7 @@ Public Class TechTreeOptions
                         drwCurrent.Item("Hiver") = 0
                     End If
                 End If
-                If Not IsDBNull(drwCurrent.Item("Tarkas")) Then
+                If Not IsDBNull(drwCurrent.Item("Tarkas")) AndAlso drwCurrent.Item("Tarkas") > 0 Then
                     If (drwCurrent.Item("Tarkas") + numAlterAllPercentages.Value) < 100 AndAlso _
                     (drwCurrent.Item("Tarkas") + numAlterAllPercentages.Value) > 0 Then
                         drwCurrent.Item("Tarkas") += numAlterAllPercentages.Value
@@ -424,7 +424,7 @@ Public Class TechTreeOptions
                         drwCurrent.Item("Tarkas") = 0
                     End If
                 End If
-                If Not IsDBNull(drwCurrent.Item("Liir")) Then
+                If Not IsDBNull(drwCurrent.Item("Liir")) AndAlso drwCurrent.Item("Liir") > 0 Then
                     If (drwCurrent.Item("Liir") + numAlterAllPercentages.Value) < 100 AndAlso _
                     (drwCurrent.Item("Liir") + numAlterAllPercentages.Value) > 0 Then
                         drwCurrent.Item("Liir") += numAlterAllPercentages.Value

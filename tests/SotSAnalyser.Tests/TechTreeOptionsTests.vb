@@ -43,12 +43,12 @@ Public Class TechTreeOptionsTests
     End Sub
 
     <Fact>
-    Public Sub AlterAllAddsToEveryChanceWithin0And100()
+    Public Sub AlterAllAddsToEveryChanceAbove0Within0And100()
         Apply("option_AlterAllPercentages", Sub(f)
                                                  f.chkAlterAllPercentages.Checked = True
                                                  f.numAlterAllPercentages.Value = 55
                                              End Sub)
-        Assert.Equal({"100", "55", "85", "75", "65"}, Chances(1))
+        Assert.Equal({"100", "0", "85", "75", "65"}, Chances(1))
         Apply("option_AlterAllPercentages", Sub(f)
                                                  f.chkAlterAllPercentages.Checked = True
                                                  f.numAlterAllPercentages.Value = -70
@@ -90,7 +90,7 @@ Public Class TechTreeOptionsTests
                                                      End Sub)
         Assert.Equal({"", "", "", "", ""}, Chances(0))
         Assert.Equal("0", Chances(1)(1))
-        Assert.All({0, 2, 3, 4}, Sub(i) Assert.InRange(CInt(Chances(1)(i)), 50, 99))
+        Assert.All({0, 2, 3, 4}, Sub(i) Assert.InRange(CInt(Chances(1)(i)), 50, 100))
         Assert.Equal({"50", "40", "30", "20", "10"}, Chances(2))
         Assert.Equal({"100", "100", "0", "100", "100"}, Chances(3))
     End Sub
@@ -101,7 +101,7 @@ Public Class TechTreeOptionsTests
                                                      f.chkRandomiseAllPercentages.Checked = True
                                                      f.trkPercentageSkew.Value = 5
                                                  End Sub)
-        Assert.All(Chances(0), Sub(c) Assert.InRange(CInt(c), 50, 99))
+        Assert.All(Chances(0), Sub(c) Assert.InRange(CInt(c), 50, 100))
         Assert.Equal("0", Chances(1)(1))
         Assert.Equal("0", Chances(3)(2))
 
@@ -110,7 +110,7 @@ Public Class TechTreeOptionsTests
                                               f.trkPercentageSkew.Value = 5
                                           End Sub)
         For intRow As Integer = 0 To 3
-            Assert.All(Chances(intRow), Sub(c) Assert.InRange(CInt(c), 50, 99))
+            Assert.All(Chances(intRow), Sub(c) Assert.InRange(CInt(c), 50, 100))
         Next
     End Sub
 
