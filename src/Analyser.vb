@@ -244,7 +244,6 @@ Public Class Analyser
         Dim strStringsLocalFile, strSotSFile As String
         Dim strCurrentLine As String
         Dim strFile, strLine As String
-        Dim intBytesRead As Integer
         Dim objASCIIEncoding As New ASCIIEncoding
         Dim objZipEntry As ZipEntry
         Dim objInputStream As ZipInputStream
@@ -287,9 +286,8 @@ Public Class Analyser
 
                     'if we're here then we've found the file, so extract it and chuck it into a collection
                     strFile = New StreamReader(objInputStream, objASCIIEncoding, False).ReadToEnd
-                    intBytesRead = strFile.Length
 
-                    If intBytesRead > 0 Then
+                    If strFile.Length > 0 Then
                         For Each strLine In strFile.Split(vbCrLf)
                             m_colStringsFile.Add(strLine.Trim)
                         Next
@@ -320,9 +318,8 @@ Public Class Analyser
 
                         ' The whole entry is read, however long, up to the end of this entry.
                         strFile = New StreamReader(objInputStream, objASCIIEncoding, False).ReadToEnd
-                        intBytesRead = strFile.Length
 
-                        If intBytesRead > 0 Then
+                        If strFile.Length > 0 Then
                             For Each strLine In strFile.Split(vbCrLf)
                                 ' splitting on the CR of each CRLF leaves the LF at the start of every
                                 ' later line, so strip it
@@ -354,9 +351,8 @@ Public Class Analyser
                     If objZipEntry.IsFile Then
 
                         strFile = New StreamReader(objInputStream, objASCIIEncoding, False).ReadToEnd
-                        intBytesRead = strFile.Length
 
-                        If intBytesRead > 0 Then
+                        If strFile.Length > 0 Then
                             For Each strLine In strFile.Split(vbCrLf)
                                 ' splitting on the CR of each CRLF leaves the LF at the start of every
                                 ' later line, so strip it
