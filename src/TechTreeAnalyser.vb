@@ -314,10 +314,10 @@ Class TechTreeAnalyser
 
         strLine = strLine.Trim
 
-        strLine = strLine.Replace("" & vbTab & "" & vbTab & "" & vbTab & "" & vbTab & "", " ")
-        strLine = strLine.Replace("" & vbTab & "" & vbTab & "" & vbTab & "", " ")
-        strLine = strLine.Replace("" & vbTab & "" & vbTab & "", " ")
-        strLine = strLine.Replace("" & vbTab & "", " ")
+        strLine = strLine.Replace(vbTab & vbTab & vbTab & vbTab, " ")
+        strLine = strLine.Replace(vbTab & vbTab & vbTab, " ")
+        strLine = strLine.Replace(vbTab & vbTab, " ")
+        strLine = strLine.Replace(vbTab, " ")
         strLine = strLine.Replace("    ", "£")
         strLine = strLine.Replace("   ", "£")
         strLine = strLine.Replace("  ", "£")

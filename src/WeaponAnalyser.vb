@@ -33,8 +33,6 @@ Class WeaponAnalyser
     ''' </summary>
     ''' <param name="colfile">A list of the lines in the file to analyse.</param>
     Private Sub AnalyseFile(ByVal colfile As List(Of String))
-        Dim strItemName As String = ""
-        Dim strItemValue As String = ""
         Dim strLine() As String
 
         For Each strCurrLine In colfile
@@ -57,7 +55,7 @@ Class WeaponAnalyser
         strItemName = strItemName.Replace("/", "")
         If RequiredString(strItemName) Then
             ' Rating values must be integers and are scaled by ten, so "7" becomes "70".
-            If strItemName.ToLower().IndexOf("Rating_".ToLower()) > -1 Then
+            If strItemName.ToLower().IndexOf("rating_") > -1 Then
                 strItemValue = (CType(strItemValue, Integer) * 10).ToString
             End If
             strItemValue = strItemValue.Replace("""", "").Replace("@", "").Replace(";", "").Replace("'", "")
@@ -72,10 +70,10 @@ Class WeaponAnalyser
         strLine = strLine.Trim
 
         ' Runs of up to four tabs give one separator. Spaces inside a value are kept.
-        strLine = strLine.Replace("" & vbTab & "" & vbTab & "" & vbTab & "" & vbTab & "", "£")
-        strLine = strLine.Replace("" & vbTab & "" & vbTab & "" & vbTab & "", "£")
-        strLine = strLine.Replace("" & vbTab & "" & vbTab & "", "£")
-        strLine = strLine.Replace("" & vbTab & "", "£")
+        strLine = strLine.Replace(vbTab & vbTab & vbTab & vbTab, "£")
+        strLine = strLine.Replace(vbTab & vbTab & vbTab, "£")
+        strLine = strLine.Replace(vbTab & vbTab, "£")
+        strLine = strLine.Replace(vbTab, "£")
 
         strReturn = strLine.Split("£")
 
