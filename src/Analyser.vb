@@ -242,7 +242,7 @@ Public Class Analyser
 
     Private Sub btnLoadSotSFiles_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnLoadSotSFiles.Click
         Dim strStringsLocalFile, strSotSFile As String
-        Dim strCurrentLine As String
+        Dim strCurrentFile As String
         Dim strFile, strLine As String
         Dim objASCIIEncoding As New ASCIIEncoding
         Dim objZipEntry As ZipEntry
@@ -261,14 +261,14 @@ Public Class Analyser
 
         'Extract the Strings.csv file from the sots_local.gob file
 
-        For Each strCurrentLine In Directory.GetFiles(m_objAnalyserINI.SotSFolder)
+        For Each strCurrentFile In Directory.GetFiles(m_objAnalyserINI.SotSFolder)
             ' Matched against the full path, case-sensitively. sots_local is tested first, so a
             ' file whose path contains both names counts as the strings archive. If several files
             ' match, the last one listed wins.
-            If strCurrentLine.IndexOf("sots_local") > -1 Then
-                strStringsLocalFile = strCurrentLine
-            ElseIf strCurrentLine.IndexOf("sots.gob") > -1 Then
-                strSotSFile = strCurrentLine
+            If strCurrentFile.IndexOf("sots_local") > -1 Then
+                strStringsLocalFile = strCurrentFile
+            ElseIf strCurrentFile.IndexOf("sots.gob") > -1 Then
+                strSotSFile = strCurrentFile
             End If
         Next
 

@@ -296,7 +296,7 @@ Public Class Output
     ''' Each radio handler sets the other to the opposite state. Setting Checked to its current
     ''' value raises no event, so the pair stops after one round.
     ''' </summary>
-    Private Sub radOverwriteSotSINI_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radOverwriteINIConfig.CheckedChanged
+    Private Sub radOverwriteINIConfig_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radOverwriteINIConfig.CheckedChanged
         radAddSotSINIToFolder.Checked = Not radOverwriteINIConfig.Checked
     End Sub
 
@@ -316,7 +316,7 @@ Public Class Output
         txtTechTreeOutputPath.Text = m_strTechTreeOutputPath
     End Sub
 
-    Private Sub chkSpecifyOutput_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSpecifyTechTreeOutput.CheckedChanged
+    Private Sub chkSpecifyTechTreeOutput_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSpecifyTechTreeOutput.CheckedChanged
         ' Inverting Enabled keeps it in step with the check box only because both controls start
         ' disabled while the box starts unchecked.
         txtTechTreeOutputPath.Enabled = Not txtTechTreeOutputPath.Enabled

@@ -4,7 +4,7 @@
 ''' </summary>
 Class TechTreeAnalyser
     Dim m_objDR As DataRow = Nothing
-    Dim p_objCheckingDT As New DataObjects
+    Dim p_objDataTables As New DataObjects
     Dim p_objDS As New DataSet
     Private p_objStringsDT As New DataTable
     Private p_strFileName As String = ""
@@ -16,12 +16,12 @@ Class TechTreeAnalyser
 
 
     Sub New()
-        p_objDS.Tables.Add(p_objCheckingDT.GetTechTreeDataTable)
-        p_objDS.Tables.Add(p_objCheckingDT.GetAllowsDataTable)
-        p_objDS.Tables.Add(p_objCheckingDT.GetStrategyDataTable)
-        p_objDS.Tables.Add(p_objCheckingDT.GetShipDataTable)
-        p_objDS.Tables.Add(p_objCheckingDT.GetRequiresDataTable)
-        p_objStringsDT = p_objCheckingDT.GetStringsDataTable()
+        p_objDS.Tables.Add(p_objDataTables.GetTechTreeDataTable)
+        p_objDS.Tables.Add(p_objDataTables.GetAllowsDataTable)
+        p_objDS.Tables.Add(p_objDataTables.GetStrategyDataTable)
+        p_objDS.Tables.Add(p_objDataTables.GetShipDataTable)
+        p_objDS.Tables.Add(p_objDataTables.GetRequiresDataTable)
+        p_objStringsDT = p_objDataTables.GetStringsDataTable()
 
     End Sub
 

@@ -1280,7 +1280,7 @@ Public Class TechTreeOptions
 
     End Sub
 
-    Private Sub numIncreaseAllPercentages_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
+    Private Sub numAlterAllPercentages_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
     Handles numAlterAllPercentages.ValueChanged
 
         m_intAlterAllPercentage = Convert.ToInt32(Me.numAlterAllPercentages.Value)

@@ -3,12 +3,12 @@
 ''' </summary>
 Class WeaponAnalyser
     Dim m_objDR As DataRow = Nothing
-    Dim p_objCheckingDT As New DataObjects
+    Dim p_objDataTables As New DataObjects
     Dim p_objDT As New DataTable
     Private p_strFileName As String = ""
 
     Sub New()
-        p_objDT = p_objCheckingDT.GetWeaponDataTable()
+        p_objDT = p_objDataTables.GetWeaponDataTable()
     End Sub
 
     ''' <summary>
