@@ -237,8 +237,6 @@ Public Class Output
     ''' </summary>
     Private Function GetDateFolderName() As String
 
-        Dim strFolderName As String = ""
-
         Dim arrDate(6) As String
         arrDate(0) = System.DateTime.Now.Year.ToString
         arrDate(1) = System.DateTime.Now.Month.ToString("00")
@@ -248,8 +246,7 @@ Public Class Output
         arrDate(5) = System.DateTime.Now.Minute.ToString("00")
         arrDate(6) = System.DateTime.Now.Second.ToString("00")
 
-        strFolderName = String.Concat(arrDate)
-        GetDateFolderName = strFolderName
+        Return String.Concat(arrDate)
 
     End Function
 

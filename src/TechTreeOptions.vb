@@ -749,19 +749,19 @@ Public Class TechTreeOptions
                 Next
 
                 If blnIsCorePercentageTech = False Then
-                    If Not (Not IsDBNull(drwCurrent.Item("Human")) = True AndAlso drwCurrent.Item("Human") = 0) Then
+                    If Not (Not IsDBNull(drwCurrent.Item("Human")) AndAlso drwCurrent.Item("Human") = 0) Then
                         drwCurrent.Item("Human") = RandomPercentage(intPercentageSkew)
                     End If
-                    If Not (Not IsDBNull(drwCurrent.Item("Zuul")) = True AndAlso drwCurrent.Item("Zuul") = 0) Then
+                    If Not (Not IsDBNull(drwCurrent.Item("Zuul")) AndAlso drwCurrent.Item("Zuul") = 0) Then
                         drwCurrent.Item("Zuul") = RandomPercentage(intPercentageSkew)
                     End If
-                    If Not (Not IsDBNull(drwCurrent.Item("Hiver")) = True AndAlso drwCurrent.Item("Hiver") = 0) Then
+                    If Not (Not IsDBNull(drwCurrent.Item("Hiver")) AndAlso drwCurrent.Item("Hiver") = 0) Then
                         drwCurrent.Item("Hiver") = RandomPercentage(intPercentageSkew)
                     End If
-                    If Not (Not IsDBNull(drwCurrent.Item("Tarkas")) = True AndAlso drwCurrent.Item("Tarkas") = 0) Then
+                    If Not (Not IsDBNull(drwCurrent.Item("Tarkas")) AndAlso drwCurrent.Item("Tarkas") = 0) Then
                         drwCurrent.Item("Tarkas") = RandomPercentage(intPercentageSkew)
                     End If
-                    If Not (Not IsDBNull(drwCurrent.Item("Liir")) = True AndAlso drwCurrent.Item("Liir") = 0) Then
+                    If Not (Not IsDBNull(drwCurrent.Item("Liir")) AndAlso drwCurrent.Item("Liir") = 0) Then
                         drwCurrent.Item("Liir") = RandomPercentage(intPercentageSkew)
                     End If
                 End If
@@ -776,19 +776,19 @@ Public Class TechTreeOptions
             Dim drwCurrent As DataRow
 
             For Each drwCurrent In .Rows()
-                If Not (Not IsDBNull(drwCurrent.Item("Human")) = True AndAlso drwCurrent.Item("Human") = 0) Then
+                If Not (Not IsDBNull(drwCurrent.Item("Human")) AndAlso drwCurrent.Item("Human") = 0) Then
                     drwCurrent.Item("Human") = RandomPercentage(intPercentageSkew)
                 End If
-                If Not (Not IsDBNull(drwCurrent.Item("Zuul")) = True AndAlso drwCurrent.Item("Zuul") = 0) Then
+                If Not (Not IsDBNull(drwCurrent.Item("Zuul")) AndAlso drwCurrent.Item("Zuul") = 0) Then
                     drwCurrent.Item("Zuul") = RandomPercentage(intPercentageSkew)
                 End If
-                If Not (Not IsDBNull(drwCurrent.Item("Hiver")) = True AndAlso drwCurrent.Item("Hiver") = 0) Then
+                If Not (Not IsDBNull(drwCurrent.Item("Hiver")) AndAlso drwCurrent.Item("Hiver") = 0) Then
                     drwCurrent.Item("Hiver") = RandomPercentage(intPercentageSkew)
                 End If
-                If Not (Not IsDBNull(drwCurrent.Item("Tarkas")) = True AndAlso drwCurrent.Item("Tarkas") = 0) Then
+                If Not (Not IsDBNull(drwCurrent.Item("Tarkas")) AndAlso drwCurrent.Item("Tarkas") = 0) Then
                     drwCurrent.Item("Tarkas") = RandomPercentage(intPercentageSkew)
                 End If
-                If Not (Not IsDBNull(drwCurrent.Item("Liir")) = True AndAlso drwCurrent.Item("Liir") = 0) Then
+                If Not (Not IsDBNull(drwCurrent.Item("Liir")) AndAlso drwCurrent.Item("Liir") = 0) Then
                     drwCurrent.Item("Liir") = RandomPercentage(intPercentageSkew)
                 End If
             Next
@@ -816,15 +816,15 @@ Public Class TechTreeOptions
 
     Private Sub option_RandomiseResearch()
 
-        Dim decMinResearchCost As Object = Decimal.Round(Me.numMinResearchCost.Value)
-        Dim decMaxResearchCost As Object = Decimal.Round(Me.numMaxResearchCost.Value)
+        Dim decMinResearchCost As Decimal = Decimal.Round(Me.numMinResearchCost.Value)
+        Dim decMaxResearchCost As Decimal = Decimal.Round(Me.numMaxResearchCost.Value)
         Dim intDistribution As Integer = ((decMaxResearchCost - decMinResearchCost) / 100) * (Me.trkResearchSkew.Value * 10)
 
         With m_objDS.Tables("AllowsData")
             Dim drwCurrent As DataRow
 
             For Each drwCurrent In .Rows()
-                If Not (Not IsDBNull(drwCurrent.Item("ResearchCost")) = True AndAlso drwCurrent.Item("ResearchCost") = 0) Then
+                If Not (Not IsDBNull(drwCurrent.Item("ResearchCost")) AndAlso drwCurrent.Item("ResearchCost") = 0) Then
                     drwCurrent.Item("ResearchCost") = RandomResearch(intDistribution, decMinResearchCost, decMaxResearchCost)
                 End If
             Next
@@ -1194,7 +1194,7 @@ Public Class TechTreeOptions
     Private Sub cboSetRacialPercentages_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles cboSetRacialPercentages.SelectedIndexChanged
 
-        Dim strSelection As Object = Me.cboSetRacialPercentages.SelectedItem
+        Dim strSelection As String = Me.cboSetRacialPercentages.SelectedItem
 
         If strSelection = "Human" Then
             m_enuCurrentSetRacialPercentageRace = Races.Human
@@ -1235,7 +1235,7 @@ Public Class TechTreeOptions
     Private Sub cboAlterRacialPercentages_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles cboAlterRacialPercentages.SelectedIndexChanged
 
-        Dim strSelection As Object = Me.cboAlterRacialPercentages.SelectedItem
+        Dim strSelection As String = Me.cboAlterRacialPercentages.SelectedItem
 
         If strSelection = "Human" Then
             m_enuCurrentAlterRacialPercentageRace = Races.Human
